@@ -99,8 +99,18 @@ Public Class Form1
                 ExecutarToolStripMenuItem.Text = "Pausar"
                 Exit Sub
             Else
+                flashmedia.Stop()
                 ExecutarToolStripMenuItem.Text = "Executar"
             End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub PararToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PararToolStripMenuItem.Click
+        Try
+            flashmedia.Stop()
+            ExecutarToolStripMenuItem.Text = "Executar"
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

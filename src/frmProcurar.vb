@@ -1,0 +1,3 @@
+Public Class frmProcurar
+
+End Class
