@@ -4,6 +4,7 @@
 ' from a Windows Forms timer while they are open.
 Public Class Form1Tests
 
+    Private Const ServerPort As Integer = 8766
     Private Shared serverStarted As Boolean
     Private Shared lastDialogTitle As String
 
@@ -27,22 +28,26 @@ Public Class Form1Tests
               End Sub)
     End Sub
 
-    ' Starts the YouTube feed stand-in once and sends the program's web requests to it.
-    Private Shared Sub UseServer(port As Integer)
+    ' Starts the YouTube feed stand-in once on ServerPort and sends the program's web requests to
+    ' proxyPort: ServerPort reaches it, another port reaches nothing.
+    Private Shared Sub UseServer(proxyPort As Integer)
         If Not serverStarted Then
-            Dim t As New Threading.Thread(Sub() YouTubeServer.Program.Main({"8766"})) With {.IsBackground = True}
+            Dim t As New Threading.Thread(Sub() YouTubeServer.Program.Main({ServerPort.ToString()})) With {.IsBackground = True}
             t.Start()
             Threading.Thread.Sleep(500)
             serverStarted = True
         End If
-        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & port)
+        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & proxyPort)
     End Sub
 
-    Private Shared Sub OpenMovie(main As Form1, movie As String)
+    ' Makes a movie file and opens it through Arquivo > Procurar Localmente - PC; returns its path.
+    Private Shared Function OpenMovie(main As Form1) As String
+        Dim movie As String = Path.Combine(Path.GetTempPath(), "filme.swf")
         File.WriteAllText(movie, "")
         Press("Open", movie)
         main.ProcurarLocalmentePCToolStripMenuItem.PerformClick()
-    End Sub
+        Return movie
+    End Function
 
     <Fact>
     Public Sub Start_opens_the_main_window_without_an_error()
@@ -84,8 +89,7 @@ Public Class Form1Tests
     Public Sub Local_movie_loads_and_plays_and_Cancel_keeps_the_player()
         Using main As New Form1
             main.Show()
-            Dim movie As String = Path.Combine(Path.GetTempPath(), "filme.swf")
-            OpenMovie(main, movie)
+            Dim movie As String = OpenMovie(main)
             Assert.Equal("FLA Files|*.fla|ShockWave Files|*.swf|All Files|*.*", main.ofd1.Filter)
             Assert.Equal(movie, main.flashmedia.Movie)
             Assert.True(main.flashmedia.Playing)
@@ -101,7 +105,7 @@ Public Class Form1Tests
     Public Sub Video_menu_pauses_plays_again_and_stops()
         Using main As New Form1
             main.Show()
-            OpenMovie(main, Path.Combine(Path.GetTempPath(), "filme.swf"))
+            OpenMovie(main)
             main.ExecutarToolStripMenuItem.PerformClick()
             Assert.False(main.flashmedia.Playing)
             Assert.Equal("Executar", main.ExecutarToolStripMenuItem.Text)
@@ -116,7 +120,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub Search_lists_matching_titles_in_order_and_Cancel_or_no_match_leaves_none()
-        UseServer(8766)
+        UseServer(ServerPort)
         Using main As New Form1
             main.Show()
             Press("OK", "VIOLÃO aula")
@@ -133,7 +137,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub Picking_a_result_plays_its_address()
-        UseServer(8766)
+        UseServer(ServerPort)
         Using main As New Form1
             main.Show()
             Press("OK", "aula de")
@@ -146,7 +150,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub Failed_search_request_shows_its_error_and_lists_nothing()
-        UseServer(8767)
+        UseServer(ServerPort + 1)
         Using main As New Form1
             main.Show()
             Press("OK", "aula")
