@@ -5,16 +5,16 @@ Imports Google.YouTube
 
 Public Class Form1
 
-    Private strSettings As YouTubeRequestSettings
-    Private strRequest As YouTubeRequest
+    Private settings As YouTubeRequestSettings
+    Private request As YouTubeRequest
     Private arrVideoIDs() As String
     Private Const strAppName As String = "Videos_Youtube"
     Private Const strKey As String = "YOUR_YOUTUBE_DEVELOPER_KEY"
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
-            strSettings = New YouTubeRequestSettings(strAppName, "Vídeos Youtube", strKey)
-            strRequest = New YouTubeRequest(strSettings)
+            settings = New YouTubeRequestSettings(strAppName, "Vídeos Youtube", strKey)
+            request = New YouTubeRequest(settings)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
