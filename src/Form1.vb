@@ -30,11 +30,11 @@ Public Class Form1
             Dim yts As New Google.GData.YouTube.YouTubeService(strAppName, strKey)
             ' Escaping stops spaces, "&" or "#" in the keywords from breaking the query string.
             Dim uri As New Uri("http://gdata.youtube.com/feeds/api/videos?q=" + Uri.EscapeDataString(strtext))
-            Dim queryUri As New Google.GData.Client.FeedQuery()
+            Dim query As New Google.GData.Client.FeedQuery()
 
             Try
-                queryUri.Uri = uri
-                Dim vidFeed As New Google.GData.Client.Feed(Of Video)(yts, queryUri)
+                query.Uri = uri
+                Dim vidFeed As New Google.GData.Client.Feed(Of Video)(yts, query)
                 Dim i As Integer = 0
                 For Each v As Video In vidFeed.Entries
                     lbResultados.Items.Add(v.Title.ToString)
